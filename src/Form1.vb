@@ -1,0 +1,92 @@
+Public Class Form1
+
+    ''' <summary>
+    ''' Timer1 ticks every 1000 ms. Each job runs only on a tick whose time of day equals its
+    ''' setting to the second. If both times are equal, the delete runs before the copy.
+    ''' </summary>
+    Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
+
+        '定时删除目录
+        If TimeOfDay = CDate(删除目录时间) Then My.Computer.FileSystem.DeleteDirectory(目标目录位置, FileIO.DeleteDirectoryOption.DeleteAllContents)
+
+        '定时复制目录
+        If TimeOfDay = CDate(复制目录时间) Then My.Computer.FileSystem.CopyDirectory(源目录位置, 目标目录位置)
+
+        '显示时间没用
+        Dim 当前时间 As Date = Now
+        Dim 下次删除时间, 下次复制时间 As Date
+        下次删除时间 = CStr(Now.Date) & " " & 删除目录时间
+        下次复制时间 = CStr(Now.Date) & " " & 复制目录时间
+
+        ' Strict > keeps today's target at the exact second. Example: at 17:00:00 with 16:47:00
+        ' set, the next run becomes tomorrow 16:47:00.
+        If 当前时间 > 下次删除时间 Then 下次删除时间 = 下次删除时间.AddDays(1)
+        If 当前时间 > 下次复制时间 Then 下次复制时间 = 下次复制时间.AddDays(1)
+
+        ' DateDiff counts unit boundaries crossed, so from 16:59:59 to 17:00:00 it shows 1 second,
+        ' 1 minute and 1 hour.
+        Lab离删除时间.Text = "下次删除目录时间 " & 下次删除时间 & "   离下次删除目录还剩" & DateDiff(DateInterval.Second, 当前时间, 下次删除时间) & "秒 约等于" & DateDiff(DateInterval.Minute, 当前时间, 下次删除时间) & "分钟 约等于" & DateDiff(DateInterval.Hour, 当前时间, 下次删除时间) & "小时"
+        Lab离复制时间.Text = "下次复制目录时间 " & 下次复制时间 & "   离下次复制目录还剩" & DateDiff(DateInterval.Second, 当前时间, 下次复制时间) & "秒 约等于" & DateDiff(DateInterval.Minute, 当前时间, 下次复制时间) & "分钟 约等于" & DateDiff(DateInterval.Hour, 当前时间, 下次复制时间) & "小时"
+
+    End Sub
+
+    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+
+        '窗口大小设置
+        Lab提示.Text = 窗口提示
+        Me.Text = 窗口标题
+        Me.CenterToScreen()
+
+        '设置
+        Tex删除目录.Text = 目标目录位置
+        Tex复制目录.Text = 源目录位置
+        Tex窗口标题.Text = 窗口标题
+        Tex窗口提示.Text = 窗口提示
+        Mas删除目录时间.Text = 删除目录时间
+        Mas复制目录时间.Text = 复制目录时间
+
+    End Sub
+
+    Private Sub But删除目录_Click(sender As Object, e As EventArgs) Handles But删除目录.Click
+
+        Dim openFile = New FolderBrowserDialog With {
+            .Description = "请选择一个要删除的目录"
+        }
+        If openFile.ShowDialog() = DialogResult.OK Then
+            Tex删除目录.Text = openFile.SelectedPath
+        End If
+        openFile.Dispose()
+        openFile = Nothing
+
+    End Sub
+
+    Private Sub But复制目录_Click(sender As Object, e As EventArgs) Handles But复制目录.Click
+
+        Dim openFile = New FolderBrowserDialog With {
+            .Description = "请选择一个要复制的目录"
+        }
+        If openFile.ShowDialog() = DialogResult.OK Then
+            Tex复制目录.Text = openFile.SelectedPath
+        End If
+        openFile.Dispose()
+        openFile = Nothing
+
+    End Sub
+
+    Private Sub But保存_Click(sender As Object, e As EventArgs) Handles But保存.Click
+
+        修改节点("根节点", "时间", "删除目录时间", Mas删除目录时间.Text, ".\程序配置.xml")
+        修改节点("根节点", "时间", "复制目录时间", Mas复制目录时间.Text, ".\程序配置.xml")
+
+        修改节点("根节点", "目录位置", "源目录位置", Tex复制目录.Text, ".\程序配置.xml")
+        修改节点("根节点", "目录位置", "目标目录位置", Tex删除目录.Text, ".\程序配置.xml")
+
+        修改节点("根节点", "提示", "窗口提示", Tex窗口提示.Text, ".\程序配置.xml")
+        修改节点("根节点", "提示", "窗口标题", Tex窗口标题.Text, ".\程序配置.xml")
+
+        MsgBox("数据已修改")
+        Exit Sub
+
+    End Sub
+
+End Class
