@@ -1,16 +1,31 @@
 Public Class Form1
 
+    '上一次 Timer1 检查定时的时间
+    Private 上次时间 As Date = Now
+
+    '计时器可能晚到而跳过设置的那一秒，所以看 上次 之后到 现在 之间是否经过了今天或昨天的 时间
+    Private Function 经过(时间 As String, 上次 As Date, 现在 As Date) As Boolean
+        Dim 今天的时间 As Date = CStr(现在.Date) & " " & 时间
+        Return (上次 < 今天的时间 AndAlso 今天的时间 <= 现在) OrElse 上次 < 今天的时间.AddDays(-1)
+    End Function
+
     ''' <summary>
-    ''' Timer1 ticks every 1000 ms. Each job runs only on a tick whose time of day equals its
-    ''' setting to the second. If both times are equal, the delete runs before the copy.
+    ''' Timer1 ticks every 1000 ms. Each job runs on the first tick at or after its set time, even
+    ''' if the timer skipped that second. If both times are equal, the delete runs before the copy.
     ''' </summary>
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
 
-        '定时删除目录
-        If TimeOfDay = CDate(删除目录时间) Then My.Computer.FileSystem.DeleteDirectory(目标目录位置, FileIO.DeleteDirectoryOption.DeleteAllContents)
+        Dim 上次 As Date = 上次时间
+        上次时间 = Now
+        Try
+            '定时删除目录，目标目录不存在时没有要删除的
+            If 经过(删除目录时间, 上次, 上次时间) AndAlso My.Computer.FileSystem.DirectoryExists(目标目录位置) Then My.Computer.FileSystem.DeleteDirectory(目标目录位置, FileIO.DeleteDirectoryOption.DeleteAllContents)
 
-        '定时复制目录
-        If TimeOfDay = CDate(复制目录时间) Then My.Computer.FileSystem.CopyDirectory(源目录位置, 目标目录位置)
+            '定时复制目录
+            If 经过(复制目录时间, 上次, 上次时间) Then My.Computer.FileSystem.CopyDirectory(源目录位置, 目标目录位置)
+        Catch ex As IO.IOException
+            MsgBox(ex.Message)
+        End Try
 
         '显示时间没用
         Dim 当前时间 As Date = Now

@@ -28,8 +28,8 @@ Public Class Form1测试
         Directory.Delete(临时目录, True)
     End Sub
 
-    '点击按钮，并在它打开的模态窗口出现后对其执行 应答
-    Private Sub 点击并应答(按钮 As Button, 应答 As Action(Of Form))
+    '执行 操作（如点击按钮），并在它打开的模态窗口出现后对其执行 应答
+    Private Sub 点击并应答(操作 As Action, 应答 As Action(Of Form))
         Dim 计时器 As New Timer With {.Interval = 200}
         AddHandler 计时器.Tick, Sub()
                                  Dim 对话框 = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(o) o.Modal)
@@ -38,7 +38,7 @@ Public Class Form1测试
                                  应答(对话框)
                              End Sub
         计时器.Start()
-        按钮.PerformClick()
+        操作()
         计时器.Dispose()
     End Sub
 
@@ -46,14 +46,14 @@ Public Class Form1测试
     Private Sub 检查选择目录(按钮 As Button, 自己的 As TextBox, 另一个 As TextBox)
         窗体.Show()
         Dim 桌面 = Environment.GetFolderPath(Environment.SpecialFolder.Desktop)
-        点击并应答(按钮, Sub(对话框)
+        点击并应答(AddressOf 按钮.PerformClick, Sub(对话框)
                            Dim 目录树 = 对话框.Controls.OfType(Of TreeView).First()
                            目录树.SelectedNode = 目录树.Nodes(0)
                            对话框.AcceptButton.PerformClick()
                        End Sub)
         Assert.Equal(桌面, 自己的.Text)
         Assert.NotEqual(桌面, 另一个.Text)
-        点击并应答(按钮, Sub(对话框) 对话框.DialogResult = DialogResult.Cancel)
+        点击并应答(AddressOf 按钮.PerformClick, Sub(对话框) 对话框.DialogResult = DialogResult.Cancel)
         Assert.Equal(桌面, 自己的.Text)
     End Sub
 
@@ -85,7 +85,7 @@ Public Class Form1测试
         窗体.Tex复制目录.Text = "新源"
         窗体.Tex窗口提示.Text = "新提示"
         窗体.Tex窗口标题.Text = "新标题"
-        点击并应答(窗体.But保存, Sub(对话框) 对话框.Close())
+        点击并应答(AddressOf 窗体.But保存.PerformClick, Sub(对话框) 对话框.Close())
         Dim 配置文件 = XDocument.Load("程序配置.xml").Root
         Assert.Equal({"07:08:09", "10:11:12", "新源", "新目标", "新提示", "新标题"},
                      {配置文件.<时间>.<删除目录时间>.Value, 配置文件.<时间>.<复制目录时间>.Value, 配置文件.<目录位置>.<源目录位置>.Value,
@@ -93,10 +93,10 @@ Public Class Form1测试
     End Sub
 
     '在一秒刚开始时交给 设置 这一秒的时间，再调用 Timer1 的处理程序
-    Private Sub 计时(设置 As Action(Of Date))
+    Private Sub 计时(Optional 设置 As Action(Of Date) = Nothing)
         Threading.Thread.Sleep(1000 - Now.Millisecond)
         Dim 现在 = Now
-        设置(现在.AddMilliseconds(-现在.Millisecond))
+        设置?.Invoke(现在.AddMilliseconds(-现在.Millisecond))
         GetType(Form1).GetMethod("Timer1_Tick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(窗体, {Nothing, EventArgs.Empty})
     End Sub
 
@@ -106,14 +106,32 @@ Public Class Form1测试
         File.WriteAllText(Path.Combine("目标", "子", "旧.txt"), "旧")
         计时(Sub(这一秒) 删除目录时间 = 这一秒.ToString("HH:mm:ss"))
         Assert.False(Directory.Exists("目标"))
+        '计时器跳过了设置的那一秒，下一次触发时仍然删除
+        Directory.CreateDirectory("目标")
+        计时(Sub(这一秒) 删除目录时间 = 这一秒.AddSeconds(1).ToString("HH:mm:ss"))
+        Threading.Thread.Sleep(1000)
+        计时()
+        Assert.False(Directory.Exists("目标"))
     End Sub
 
     <Fact>
     Public Sub 到时复制源目录()
         Directory.CreateDirectory(Path.Combine("源", "子"))
         File.WriteAllText(Path.Combine("源", "子", "数据.txt"), "数据")
-        计时(Sub(这一秒) 复制目录时间 = 这一秒.ToString("HH:mm:ss"))
+        '目标目录还不存在，两个时间相同：先删除（没有要删除的），再复制
+        计时(Sub(这一秒)
+               删除目录时间 = 这一秒.ToString("HH:mm:ss")
+               复制目录时间 = 删除目录时间
+           End Sub)
         Assert.Equal("数据", File.ReadAllText(Path.Combine("目标", "子", "数据.txt")))
+        '目标中已有同名文件，复制失败时显示消息，程序继续运行
+        Dim 已提示 = False
+        点击并应答(Sub() 计时(Sub(这一秒) 复制目录时间 = 这一秒.ToString("HH:mm:ss")),
+                 Sub(对话框)
+                     已提示 = True
+                     对话框.Close()
+                 End Sub)
+        Assert.True(已提示)
     End Sub
 
     '删除在 90 秒后，今天；复制在 90 秒前，所以是明天
