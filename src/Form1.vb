@@ -64,27 +64,27 @@ Public Class Form1
 
     Private Sub But删除目录_Click(sender As Object, e As EventArgs) Handles But删除目录.Click
 
-        Dim openFile = New FolderBrowserDialog With {
+        Dim 目录对话框 = New FolderBrowserDialog With {
             .Description = "请选择一个要删除的目录"
         }
-        If openFile.ShowDialog() = DialogResult.OK Then
-            Tex删除目录.Text = openFile.SelectedPath
+        If 目录对话框.ShowDialog() = DialogResult.OK Then
+            Tex删除目录.Text = 目录对话框.SelectedPath
         End If
-        openFile.Dispose()
-        openFile = Nothing
+        目录对话框.Dispose()
+        目录对话框 = Nothing
 
     End Sub
 
     Private Sub But复制目录_Click(sender As Object, e As EventArgs) Handles But复制目录.Click
 
-        Dim openFile = New FolderBrowserDialog With {
+        Dim 目录对话框 = New FolderBrowserDialog With {
             .Description = "请选择一个要复制的目录"
         }
-        If openFile.ShowDialog() = DialogResult.OK Then
-            Tex复制目录.Text = openFile.SelectedPath
+        If 目录对话框.ShowDialog() = DialogResult.OK Then
+            Tex复制目录.Text = 目录对话框.SelectedPath
         End If
-        openFile.Dispose()
-        openFile = Nothing
+        目录对话框.Dispose()
+        目录对话框 = Nothing
 
     End Sub
 
