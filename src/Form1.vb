@@ -5,7 +5,7 @@ Public Class Form1
 
     '计时器可能晚到而跳过设置的那一秒，所以看 上次 之后到 现在 之间是否经过了今天或昨天的 时间
     Private Function 经过(时间 As String, 上次 As Date, 现在 As Date) As Boolean
-        Dim 今天的时间 As Date = CStr(现在.Date) & " " & 时间
+        Dim 今天的时间 As Date = 现在.Date & " " & 时间
         Return (上次 < 今天的时间 AndAlso 今天的时间 <= 现在) OrElse 上次 < 今天的时间.AddDays(-1)
     End Function
 
@@ -30,8 +30,8 @@ Public Class Form1
         '显示时间没用
         Dim 当前时间 As Date = Now
         Dim 下次删除时间, 下次复制时间 As Date
-        下次删除时间 = CStr(Now.Date) & " " & 删除目录时间
-        下次复制时间 = CStr(Now.Date) & " " & 复制目录时间
+        下次删除时间 = Now.Date & " " & 删除目录时间
+        下次复制时间 = Now.Date & " " & 复制目录时间
 
         ' Strict > keeps today's target at the exact second. Example: at 17:00:00 with 16:47:00
         ' set, the next run becomes tomorrow 16:47:00.

@@ -143,8 +143,8 @@ Public Class Form1测试
                删除目录时间 = 这一秒.AddSeconds(90).ToString("HH:mm:ss")
                复制目录时间 = 这一秒.AddSeconds(-90).ToString("HH:mm:ss")
            End Sub)
-        Assert.StartsWith("下次删除目录时间 " & CStr(现在.AddSeconds(90)) & "   离下次删除目录还剩89秒", 窗体.Lab离删除时间.Text)
-        Assert.StartsWith("下次复制目录时间 " & CStr(现在.AddSeconds(-90).AddDays(1)) & "   离下次复制目录还剩86309秒", 窗体.Lab离复制时间.Text)
+        Assert.StartsWith("下次删除目录时间 " & 现在.AddSeconds(90) & "   离下次删除目录还剩89秒", 窗体.Lab离删除时间.Text)
+        Assert.StartsWith("下次复制目录时间 " & 现在.AddSeconds(-90).AddDays(1) & "   离下次复制目录还剩86309秒", 窗体.Lab离复制时间.Text)
     End Sub
 
 End Class
